@@ -1,0 +1,211 @@
+Public Class Form1
+
+    Dim zl, abfry, abfr As Object
+
+    Dim destinpath, sourcepath As Object
+
+    Private Sub sub_copy()
+
+        Dim comlin As String
+
+        sourcepath = TextBox1.Text + "\"
+        destinpath = TextBox2.Text
+        zl = 1
+
+
+        comlin = TextBox1.Text
+
+        Do
+            If Microsoft.VisualBasic.Right(comlin, 1) = "\" Then Exit Do
+            comlin = Microsoft.VisualBasic.Left(comlin, Len(comlin) - 1)
+
+        Loop
+
+        For i = 0 To ListBox1.Items.Count - 1
+            abfry = ListBox1.Items.Item(i).ToString
+            FileCopy(CStr(comlin & abfry), CStr(TextBox2.Text + "\" & abfry))
+            Beep()
+            ListBox2.Items.Add(abfry)
+            ListBox2.Refresh()
+        Next
+        Button2.BackColor = Color.LightPink
+
+    End Sub
+
+    Private Sub sub_load_source_dest()
+
+        ' Holds at most 501 names for each folder.
+        Dim sep(500) As String
+
+        ListBox1.Items.Clear()
+        ListBox2.Items.Clear()
+        zl = 0
+
+        Dim dword As String
+
+        dword = "D:\B*.*"
+
+        ' There is no separator before "*.*", so the last part of the text acts as a name prefix.
+        ' "F:\CD01" lists entries in F:\ whose names start with "CD01".
+        abfry = Dir(CStr(TextBox1.Text + "*.*"))
+        Do While abfry > ""
+            sep(zl) = CStr(abfry)
+            zl = zl + 1
+            ListBox1.Items.Add(abfry)
+            abfry = Dir()
+
+        Loop
+
+        Beep()
+
+        ' Setting Sorted after filling sorts the existing items, so copy and both renames work in
+        ' alphabetical order.
+        ListBox1.Sorted = True
+
+        zl = 0
+        abfry = Dir$(CStr(TextBox2.Text + "\" + "*.mp3"))
+        Do While abfry > ""
+            sep(zl) = CStr(abfry)
+            zl = zl + 1
+
+            ListBox2.Items.Add(abfry)
+            abfry = Dir()
+
+        Loop
+        Beep()
+    End Sub
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        sub_load_source_dest()
+
+        Button2.BackColor = Color.LightGray
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        sub_copy()
+
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ListBox3.Items.Add("C:\")
+        ListBox3.Items.Add("D:\")
+        ListBox3.Items.Add("E:\")
+        ListBox3.Items.Add("F:\musik_mp3\")
+        ListBox3.Items.Add("E:\Tintenherz\")
+
+
+        ListBox4.Items.Add("E:\")
+
+
+        ListBox3.Items.Add("F:\")
+        ListBox3.Items.Add("G:\")
+
+        ListBox4.Items.Add("F:\")
+        ListBox4.Items.Add("G:\")
+
+    End Sub
+
+    Private Sub ListBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox3.SelectedIndexChanged
+        TextBox1.Text = ListBox3.SelectedItem.ToString
+
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+
+        Dim zl As Object
+
+        For i = 0 To 19
+
+            zl = TextBox2.Text
+
+            ' TextBox2 gets no "\" here, so "E:\" yields "E:\CD01" to "E:\CD20". Folders that
+            ' already exist are skipped.
+            If Dir(zl & "CD" & Format(1 + i, "00"), FileAttribute.Directory) = Nothing Then
+                If i < 9 Then MkDir(zl & "CD0" & (1 + i))
+                If i > 8 Then MkDir(zl & "CD" & (1 + i))
+            End If
+
+
+        Next
+
+    End Sub
+
+
+
+    Private Sub ListBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox4.SelectedIndexChanged
+        TextBox2.Text = ListBox4.SelectedItem.ToString + "CD01"
+    End Sub
+
+    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
+
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+
+        Dim shth As Object
+        Dim sep As String
+        Dim zl, abfr As Object
+
+        sourcepath = TextBox1.Text + "\"
+        destinpath = TextBox2.Text
+
+
+        Dim charf As Object
+        sep = TextBox3.Text
+
+
+        ' The separator is the part of TextBox3 before "#". The default " - # " gives " - ".
+        For i = 1 To Len(sep)
+            charf = Mid(sep, i, 1)
+            If charf = "#" Then Exit For
+            shth = shth & Mid(sep, i, 1)
+        Next
+
+        For i = 0 To ListBox1.Items.Count - 1
+            abfry = ListBox1.Items.Item(i).ToString
+
+            abfr = InStr(CStr(abfry), CStr(shth))
+            charf = Mid(CStr(abfry), abfr + Len(shth), 1)
+
+
+            charf = InStr("0123456789", Mid(CStr(abfry), abfr + Len(shth), 1))
+
+            ' Pads only when exactly one digit follows the separator. "Teil - 5 a.mp3" becomes
+            ' "Teil - 05 a.mp3", while "- 12" stays unchanged.
+            If InStr("0123456789", Mid(CStr(abfry), abfr + Len(shth), 1)) > 0 And InStr("0123456789", Mid(CStr(abfry), abfr + Len(shth) + 1, 1)) = 0 Then
+                zl = Microsoft.VisualBasic.Left(CStr(abfry), abfr + Len(shth) - 1) + "0" + Mid(CStr(abfry), abfr + Len(shth))
+
+                Rename(CStr(TextBox1.Text + "\" & abfry), CStr(TextBox1.Text + "\" & zl))
+
+                Beep()
+            End If
+        Next
+
+        ' Pink marks the lists as stale until refresh resets the colour.
+        Button2.BackColor = Color.LightPink
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+
+        Dim dsth As Object
+        Dim sep As String
+        Dim zl, abfr As Object
+
+        sep = TextBox3.Text
+        sourcepath = TextBox1.Text + "\"
+
+        For i = 0 To ListBox1.Items.Count - 1
+            abfry = ListBox1.Items.Item(i).ToString
+
+            abfr = InStr(CStr(abfry), "(")
+            zl = InStr(CStr(abfry), ")")
+
+            ' Number 7 gives "007 Tintentod.mp3". Past 999, only the last three digits are kept.
+            dsth = Microsoft.VisualBasic.Right("000" + CStr(i + 1), 3) + " Tintentod.mp3"
+            Rename(CStr(TextBox1.Text + "\" & abfry), CStr(TextBox1.Text + "\" & dsth))
+        Next
+        Button2.BackColor = Color.LightPink
+
+    End Sub
+End Class
