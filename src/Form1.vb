@@ -15,7 +15,7 @@ Public Class Form1
 
         comlin = TextBox1.Text
 
-        Do
+        Do Until comlin = ""
             If Microsoft.VisualBasic.Right(comlin, 1) = "\" Then Exit Do
             comlin = Microsoft.VisualBasic.Left(comlin, Len(comlin) - 1)
 
@@ -34,7 +34,7 @@ Public Class Form1
 
     Private Sub sub_load_source_dest()
 
-        ' Holds at most 501 names for each folder.
+        ' Has room for 501 names and grows when a folder holds more.
         Dim sep(500) As String
 
         ListBox1.Items.Clear()
@@ -49,6 +49,7 @@ Public Class Form1
         ' "F:\CD01" lists entries in F:\ whose names start with "CD01".
         abfry = Dir(CStr(TextBox1.Text + "*.*"))
         Do While abfry > ""
+            If zl > UBound(sep) Then ReDim Preserve sep(2 * zl)
             sep(zl) = CStr(abfry)
             zl = zl + 1
             ListBox1.Items.Add(abfry)
@@ -65,6 +66,7 @@ Public Class Form1
         zl = 0
         abfry = Dir$(CStr(TextBox2.Text + "\" + "*.mp3"))
         Do While abfry > ""
+            If zl > UBound(sep) Then ReDim Preserve sep(2 * zl)
             sep(zl) = CStr(abfry)
             zl = zl + 1
 
@@ -117,10 +119,10 @@ Public Class Form1
 
         For i = 0 To 19
 
-            zl = TextBox2.Text
+            zl = Microsoft.VisualBasic.Left(TextBox2.Text, InStrRev(TextBox2.Text, "\"))
 
-            ' TextBox2 gets no "\" here, so "E:\" yields "E:\CD01" to "E:\CD20". Folders that
-            ' already exist are skipped.
+            ' TextBox2 is cut back to its last "\", so "E:\" and "E:\CD01" yield "E:\CD01" to
+            ' "E:\CD20". Folders that already exist are skipped.
             If Dir(zl & "CD" & Format(1 + i, "00"), FileAttribute.Directory) = Nothing Then
                 If i < 9 Then MkDir(zl & "CD0" & (1 + i))
                 If i > 8 Then MkDir(zl & "CD" & (1 + i))
@@ -147,7 +149,7 @@ Public Class Form1
         Dim sep As String
         Dim zl, abfr As Object
 
-        sourcepath = TextBox1.Text + "\"
+        sourcepath = Microsoft.VisualBasic.Left(TextBox1.Text, InStrRev(TextBox1.Text, "\"))
         destinpath = TextBox2.Text
 
 
@@ -173,10 +175,10 @@ Public Class Form1
 
             ' Pads only when exactly one digit follows the separator. "Teil - 5 a.mp3" becomes
             ' "Teil - 05 a.mp3", while "- 12" stays unchanged.
-            If InStr("0123456789", Mid(CStr(abfry), abfr + Len(shth), 1)) > 0 And InStr("0123456789", Mid(CStr(abfry), abfr + Len(shth) + 1, 1)) = 0 Then
+            If abfr > 0 And InStr("0123456789", Mid(CStr(abfry), abfr + Len(shth), 1)) > 0 And InStr("0123456789", Mid(CStr(abfry), abfr + Len(shth) + 1, 1)) = 0 Then
                 zl = Microsoft.VisualBasic.Left(CStr(abfry), abfr + Len(shth) - 1) + "0" + Mid(CStr(abfry), abfr + Len(shth))
 
-                Rename(CStr(TextBox1.Text + "\" & abfry), CStr(TextBox1.Text + "\" & zl))
+                Rename(CStr(sourcepath & abfry), CStr(sourcepath & zl))
 
                 Beep()
             End If
@@ -193,7 +195,7 @@ Public Class Form1
         Dim zl, abfr As Object
 
         sep = TextBox3.Text
-        sourcepath = TextBox1.Text + "\"
+        sourcepath = Microsoft.VisualBasic.Left(TextBox1.Text, InStrRev(TextBox1.Text, "\"))
 
         For i = 0 To ListBox1.Items.Count - 1
             abfry = ListBox1.Items.Item(i).ToString
@@ -203,7 +205,7 @@ Public Class Form1
 
             ' Number 7 gives "007 Tintentod.mp3". Past 999, only the last three digits are kept.
             dsth = Microsoft.VisualBasic.Right("000" + CStr(i + 1), 3) + " Tintentod.mp3"
-            Rename(CStr(TextBox1.Text + "\" & abfry), CStr(TextBox1.Text + "\" & dsth))
+            Rename(CStr(sourcepath & abfry), CStr(sourcepath & dsth))
         Next
         Button2.BackColor = Color.LightPink
 

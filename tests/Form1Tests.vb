@@ -63,6 +63,14 @@ Public Class Form1Tests
             Ctl(f, "TextBox1").Text = source & "b"
             Ctl(f, "Button2").PerformClick()
             Assert.Equal({"b.mp3"}, Names(Ctl(f, "ListBox1")))
+
+            ' More than 501 names in each list.
+            Dim many = NewFolder(Enumerable.Range(0, 502).Select(Function(n) n & ".mp3").ToArray())
+            Ctl(f, "TextBox1").Text = many
+            Ctl(f, "TextBox2").Text = many.TrimEnd("\"c)
+            Ctl(f, "Button2").PerformClick()
+            Assert.Equal(502, Ctl(f, "ListBox1").Items.Count)
+            Assert.Equal(502, Ctl(f, "ListBox2").Items.Count)
         End Using
     End Sub
 
@@ -85,45 +93,53 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub TwentyCdFoldersAreMadeAndExistingOnesKept()
-        Dim destination = NewFolder()
-        Directory.CreateDirectory(destination & "CD05")
-        File.WriteAllText(destination & "CD05\keep.mp3", "keep")
-        Using f = ShownForm()
-            Ctl(f, "TextBox2").Text = destination
-            Ctl(f, "Button5").PerformClick()
-        End Using
-        For i = 1 To 20
-            Assert.True(Directory.Exists(destination & "CD" & i.ToString("00")))
+        ' The destination text is a folder, or a CD folder in it as the destination list gives.
+        For Each cd In {"", "CD01"}
+            Dim destination = NewFolder()
+            Directory.CreateDirectory(destination & "CD05")
+            File.WriteAllText(destination & "CD05\keep.mp3", "keep")
+            Using f = ShownForm()
+                Ctl(f, "TextBox2").Text = destination & cd
+                Ctl(f, "Button5").PerformClick()
+            End Using
+            For i = 1 To 20
+                Assert.True(Directory.Exists(destination & "CD" & i.ToString("00")))
+            Next
+            Assert.Equal(20, Directory.GetDirectories(destination).Length)
+            Assert.Equal("keep", File.ReadAllText(destination & "CD05\keep.mp3"))
         Next
-        Assert.Equal(20, Directory.GetDirectories(destination).Length)
-        Assert.Equal("keep", File.ReadAllText(destination & "CD05\keep.mp3"))
     End Sub
 
     <Fact>
     Public Sub ReplacePadsASingleDigitAfterTheSeparator()
-        Dim source = NewFolder("Teil - 5 a.mp3", "Teil - 12 b.mp3")
-        Using f = ShownForm()
-            Ctl(f, "TextBox1").Text = source
-            Ctl(f, "Button2").PerformClick()
-            Ctl(f, "Button3").PerformClick()
-            Assert.Equal(Color.LightPink, Ctl(f, "Button2").BackColor)
-        End Using
-        Assert.Equal("Teil - 5 a.mp3", File.ReadAllText(source & "Teil - 05 a.mp3"))
-        Assert.True(File.Exists(source & "Teil - 12 b.mp3"))
-        Assert.False(File.Exists(source & "Teil - 5 a.mp3"))
+        ' The source text is a folder, or a name prefix in it.
+        For Each prefix In {"", "Teil"}
+            Dim source = NewFolder("Teil - 5 a.mp3", "Teil - 12 b.mp3")
+            Using f = ShownForm()
+                Ctl(f, "TextBox1").Text = source & prefix
+                Ctl(f, "Button2").PerformClick()
+                Ctl(f, "Button3").PerformClick()
+                Assert.Equal(Color.LightPink, Ctl(f, "Button2").BackColor)
+            End Using
+            Assert.Equal("Teil - 5 a.mp3", File.ReadAllText(source & "Teil - 05 a.mp3"))
+            Assert.True(File.Exists(source & "Teil - 12 b.mp3"))
+            Assert.False(File.Exists(source & "Teil - 5 a.mp3"))
+        Next
     End Sub
 
     <Fact>
     Public Sub RenameNumbersTheFilesInListOrder()
-        Dim source = NewFolder("b.mp3", "a.mp3")
-        Using f = ShownForm()
-            Ctl(f, "TextBox1").Text = source
-            Ctl(f, "Button2").PerformClick()
-            Ctl(f, "Button4").PerformClick()
-        End Using
-        Assert.Equal("a.mp3", File.ReadAllText(source & "001 Tintentod.mp3"))
-        Assert.Equal("b.mp3", File.ReadAllText(source & "002 Tintentod.mp3"))
-        Assert.Equal(2, Directory.GetFiles(source).Length)
+        For Each prefix In {"", "t"}
+            Dim source = NewFolder("tb.mp3", "ta.mp3")
+            Using f = ShownForm()
+                Ctl(f, "TextBox1").Text = source & prefix
+                Ctl(f, "Button2").PerformClick()
+                Ctl(f, "Button4").PerformClick()
+            End Using
+            Assert.Equal("ta.mp3", File.ReadAllText(source & "001 Tintentod.mp3"))
+            Assert.Equal("tb.mp3", File.ReadAllText(source & "002 Tintentod.mp3"))
+            Assert.Equal(2, Directory.GetFiles(source).Length)
+        Next
     End Sub
 
 End Class
