@@ -1,17 +1,12 @@
 Public Class Form1
 
-    Dim zl, abfry, abfr As Object
+    Dim abfry As Object
 
-    Dim destinpath, sourcepath As Object
+    Dim sourcepath As Object
 
     Private Sub sub_copy()
 
         Dim comlin As String
-
-        sourcepath = TextBox1.Text + "\"
-        destinpath = TextBox2.Text
-        zl = 1
-
 
         comlin = TextBox1.Text
 
@@ -34,24 +29,13 @@ Public Class Form1
 
     Private Sub sub_load_source_dest()
 
-        ' Has room for 501 names and grows when a folder holds more.
-        Dim sep(500) As String
-
         ListBox1.Items.Clear()
         ListBox2.Items.Clear()
-        zl = 0
-
-        Dim dword As String
-
-        dword = "D:\B*.*"
 
         ' There is no separator before "*.*", so the last part of the text acts as a name prefix.
         ' "F:\CD01" lists entries in F:\ whose names start with "CD01".
         abfry = Dir(CStr(TextBox1.Text + "*.*"))
         Do While abfry > ""
-            If zl > UBound(sep) Then ReDim Preserve sep(2 * zl)
-            sep(zl) = CStr(abfry)
-            zl = zl + 1
             ListBox1.Items.Add(abfry)
             abfry = Dir()
 
@@ -63,13 +47,8 @@ Public Class Form1
         ' alphabetical order.
         ListBox1.Sorted = True
 
-        zl = 0
         abfry = Dir$(CStr(TextBox2.Text + "\" + "*.mp3"))
         Do While abfry > ""
-            If zl > UBound(sep) Then ReDim Preserve sep(2 * zl)
-            sep(zl) = CStr(abfry)
-            zl = zl + 1
-
             ListBox2.Items.Add(abfry)
             abfry = Dir()
 
@@ -150,8 +129,6 @@ Public Class Form1
         Dim zl, abfr As Object
 
         sourcepath = Microsoft.VisualBasic.Left(TextBox1.Text, InStrRev(TextBox1.Text, "\"))
-        destinpath = TextBox2.Text
-
 
         Dim charf As Object
         sep = TextBox3.Text
@@ -168,10 +145,6 @@ Public Class Form1
             abfry = ListBox1.Items.Item(i).ToString
 
             abfr = InStr(CStr(abfry), CStr(shth))
-            charf = Mid(CStr(abfry), abfr + Len(shth), 1)
-
-
-            charf = InStr("0123456789", Mid(CStr(abfry), abfr + Len(shth), 1))
 
             ' Pads only when exactly one digit follows the separator. "Teil - 5 a.mp3" becomes
             ' "Teil - 05 a.mp3", while "- 12" stays unchanged.
@@ -191,17 +164,11 @@ Public Class Form1
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
         Dim dsth As Object
-        Dim sep As String
-        Dim zl, abfr As Object
 
-        sep = TextBox3.Text
         sourcepath = Microsoft.VisualBasic.Left(TextBox1.Text, InStrRev(TextBox1.Text, "\"))
 
         For i = 0 To ListBox1.Items.Count - 1
             abfry = ListBox1.Items.Item(i).ToString
-
-            abfr = InStr(CStr(abfry), "(")
-            zl = InStr(CStr(abfry), ")")
 
             ' Number 7 gives "007 Tintentod.mp3". Past 999, only the last three digits are kept.
             dsth = Microsoft.VisualBasic.Right("000" + CStr(i + 1), 3) + " Tintentod.mp3"
