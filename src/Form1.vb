@@ -1,26 +1,24 @@
 Public Class Form1
 
-    Dim abfry As Object
+    Dim filename As Object
 
     Dim sourcepath As Object
 
     Private Sub sub_copy()
 
-        Dim comlin As String
+        sourcepath = TextBox1.Text
 
-        comlin = TextBox1.Text
-
-        Do Until comlin = ""
-            If Microsoft.VisualBasic.Right(comlin, 1) = "\" Then Exit Do
-            comlin = Microsoft.VisualBasic.Left(comlin, Len(comlin) - 1)
+        Do Until sourcepath = ""
+            If Microsoft.VisualBasic.Right(sourcepath, 1) = "\" Then Exit Do
+            sourcepath = Microsoft.VisualBasic.Left(sourcepath, Len(sourcepath) - 1)
 
         Loop
 
         For i = 0 To ListBox1.Items.Count - 1
-            abfry = ListBox1.Items.Item(i).ToString
-            FileCopy(CStr(comlin & abfry), CStr(TextBox2.Text + "\" & abfry))
+            filename = ListBox1.Items.Item(i).ToString
+            FileCopy(CStr(sourcepath & filename), CStr(TextBox2.Text + "\" & filename))
             Beep()
-            ListBox2.Items.Add(abfry)
+            ListBox2.Items.Add(filename)
             ListBox2.Refresh()
         Next
         Button2.BackColor = Color.LightPink
@@ -34,10 +32,10 @@ Public Class Form1
 
         ' There is no separator before "*.*", so the last part of the text acts as a name prefix.
         ' "F:\CD01" lists entries in F:\ whose names start with "CD01".
-        abfry = Dir(CStr(TextBox1.Text + "*.*"))
-        Do While abfry > ""
-            ListBox1.Items.Add(abfry)
-            abfry = Dir()
+        filename = Dir(CStr(TextBox1.Text + "*.*"))
+        Do While filename > ""
+            ListBox1.Items.Add(filename)
+            filename = Dir()
 
         Loop
 
@@ -47,10 +45,10 @@ Public Class Form1
         ' alphabetical order.
         ListBox1.Sorted = True
 
-        abfry = Dir$(CStr(TextBox2.Text + "\" + "*.mp3"))
-        Do While abfry > ""
-            ListBox2.Items.Add(abfry)
-            abfry = Dir()
+        filename = Dir$(CStr(TextBox2.Text + "\" + "*.mp3"))
+        Do While filename > ""
+            ListBox2.Items.Add(filename)
+            filename = Dir()
 
         Loop
         Beep()
@@ -94,17 +92,17 @@ Public Class Form1
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
-        Dim zl As Object
+        Dim destinfolder As Object
 
         For i = 0 To 19
 
-            zl = Microsoft.VisualBasic.Left(TextBox2.Text, InStrRev(TextBox2.Text, "\"))
+            destinfolder = Microsoft.VisualBasic.Left(TextBox2.Text, InStrRev(TextBox2.Text, "\"))
 
             ' TextBox2 is cut back to its last "\", so "E:\" and "E:\CD01" yield "E:\CD01" to
             ' "E:\CD20". Folders that already exist are skipped.
-            If Dir(zl & "CD" & Format(1 + i, "00"), FileAttribute.Directory) = Nothing Then
-                If i < 9 Then MkDir(zl & "CD0" & (1 + i))
-                If i > 8 Then MkDir(zl & "CD" & (1 + i))
+            If Dir(destinfolder & "CD" & Format(1 + i, "00"), FileAttribute.Directory) = Nothing Then
+                If i < 9 Then MkDir(destinfolder & "CD0" & (1 + i))
+                If i > 8 Then MkDir(destinfolder & "CD" & (1 + i))
             End If
 
 
@@ -124,34 +122,34 @@ Public Class Form1
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
-        Dim shth As Object
-        Dim sep As String
-        Dim zl, abfr As Object
+        Dim separator As Object
+        Dim pattern As String
+        Dim newname, position As Object
 
         sourcepath = Microsoft.VisualBasic.Left(TextBox1.Text, InStrRev(TextBox1.Text, "\"))
 
-        Dim charf As Object
-        sep = TextBox3.Text
+        Dim character As Object
+        pattern = TextBox3.Text
 
 
         ' The separator is the part of TextBox3 before "#". The default " - # " gives " - ".
-        For i = 1 To Len(sep)
-            charf = Mid(sep, i, 1)
-            If charf = "#" Then Exit For
-            shth = shth & Mid(sep, i, 1)
+        For i = 1 To Len(pattern)
+            character = Mid(pattern, i, 1)
+            If character = "#" Then Exit For
+            separator = separator & Mid(pattern, i, 1)
         Next
 
         For i = 0 To ListBox1.Items.Count - 1
-            abfry = ListBox1.Items.Item(i).ToString
+            filename = ListBox1.Items.Item(i).ToString
 
-            abfr = InStr(CStr(abfry), CStr(shth))
+            position = InStr(CStr(filename), CStr(separator))
 
             ' Pads only when exactly one digit follows the separator. "Teil - 5 a.mp3" becomes
             ' "Teil - 05 a.mp3", while "- 12" stays unchanged.
-            If abfr > 0 And InStr("0123456789", Mid(CStr(abfry), abfr + Len(shth), 1)) > 0 And InStr("0123456789", Mid(CStr(abfry), abfr + Len(shth) + 1, 1)) = 0 Then
-                zl = Microsoft.VisualBasic.Left(CStr(abfry), abfr + Len(shth) - 1) + "0" + Mid(CStr(abfry), abfr + Len(shth))
+            If position > 0 And InStr("0123456789", Mid(CStr(filename), position + Len(separator), 1)) > 0 And InStr("0123456789", Mid(CStr(filename), position + Len(separator) + 1, 1)) = 0 Then
+                newname = Microsoft.VisualBasic.Left(CStr(filename), position + Len(separator) - 1) + "0" + Mid(CStr(filename), position + Len(separator))
 
-                Rename(CStr(sourcepath & abfry), CStr(sourcepath & zl))
+                Rename(CStr(sourcepath & filename), CStr(sourcepath & newname))
 
                 Beep()
             End If
@@ -163,16 +161,16 @@ Public Class Form1
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
-        Dim dsth As Object
+        Dim newname As Object
 
         sourcepath = Microsoft.VisualBasic.Left(TextBox1.Text, InStrRev(TextBox1.Text, "\"))
 
         For i = 0 To ListBox1.Items.Count - 1
-            abfry = ListBox1.Items.Item(i).ToString
+            filename = ListBox1.Items.Item(i).ToString
 
             ' Number 7 gives "007 Tintentod.mp3". Past 999, only the last three digits are kept.
-            dsth = Microsoft.VisualBasic.Right("000" + CStr(i + 1), 3) + " Tintentod.mp3"
-            Rename(CStr(sourcepath & abfry), CStr(sourcepath & dsth))
+            newname = Microsoft.VisualBasic.Right("000" + CStr(i + 1), 3) + " Tintentod.mp3"
+            Rename(CStr(sourcepath & filename), CStr(sourcepath & newname))
         Next
         Button2.BackColor = Color.LightPink
 
