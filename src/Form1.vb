@@ -1,8 +1,8 @@
 Public Class Form1
 
-    Dim filename As Object
+    Dim filename As String
 
-    Dim sourcepath As Object
+    Dim sourcepath As String
 
     Private Sub sub_copy()
 
@@ -16,7 +16,7 @@ Public Class Form1
 
         For i = 0 To ListBox1.Items.Count - 1
             filename = ListBox1.Items.Item(i).ToString
-            FileCopy(CStr(sourcepath & filename), CStr(TextBox2.Text + "\" & filename))
+            FileCopy(sourcepath & filename, TextBox2.Text + "\" & filename)
             Beep()
             ListBox2.Items.Add(filename)
             ListBox2.Refresh()
@@ -32,7 +32,7 @@ Public Class Form1
 
         ' There is no separator before "*.*", so the last part of the text acts as a name prefix.
         ' "F:\CD01" lists entries in F:\ whose names start with "CD01".
-        filename = Dir(CStr(TextBox1.Text + "*.*"))
+        filename = Dir(TextBox1.Text + "*.*")
         Do While filename > ""
             ListBox1.Items.Add(filename)
             filename = Dir()
@@ -45,7 +45,7 @@ Public Class Form1
         ' alphabetical order.
         ListBox1.Sorted = True
 
-        filename = Dir$(CStr(TextBox2.Text + "\" + "*.mp3"))
+        filename = Dir$(TextBox2.Text + "\" + "*.mp3")
         Do While filename > ""
             ListBox2.Items.Add(filename)
             filename = Dir()
@@ -92,7 +92,7 @@ Public Class Form1
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
-        Dim destinfolder As Object
+        Dim destinfolder As String
 
         For i = 0 To 19
 
@@ -122,13 +122,13 @@ Public Class Form1
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
-        Dim separator As Object
+        Dim separator As String
         Dim pattern As String
-        Dim newname, position As Object
+        Dim newname As String, position As Integer
 
         sourcepath = Microsoft.VisualBasic.Left(TextBox1.Text, InStrRev(TextBox1.Text, "\"))
 
-        Dim character As Object
+        Dim character As String
         pattern = TextBox3.Text
 
 
@@ -142,14 +142,14 @@ Public Class Form1
         For i = 0 To ListBox1.Items.Count - 1
             filename = ListBox1.Items.Item(i).ToString
 
-            position = InStr(CStr(filename), CStr(separator))
+            position = InStr(filename, separator)
 
             ' Pads only when exactly one digit follows the separator. "Teil - 5 a.mp3" becomes
             ' "Teil - 05 a.mp3", while "- 12" stays unchanged.
-            If position > 0 And InStr("0123456789", Mid(CStr(filename), position + Len(separator), 1)) > 0 And InStr("0123456789", Mid(CStr(filename), position + Len(separator) + 1, 1)) = 0 Then
-                newname = Microsoft.VisualBasic.Left(CStr(filename), position + Len(separator) - 1) + "0" + Mid(CStr(filename), position + Len(separator))
+            If position > 0 And InStr("0123456789", Mid(filename, position + Len(separator), 1)) > 0 And InStr("0123456789", Mid(filename, position + Len(separator) + 1, 1)) = 0 Then
+                newname = Microsoft.VisualBasic.Left(filename, position + Len(separator) - 1) + "0" + Mid(filename, position + Len(separator))
 
-                Rename(CStr(sourcepath & filename), CStr(sourcepath & newname))
+                Rename(sourcepath & filename, sourcepath & newname)
 
                 Beep()
             End If
@@ -161,7 +161,7 @@ Public Class Form1
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
-        Dim newname As Object
+        Dim newname As String
 
         sourcepath = Microsoft.VisualBasic.Left(TextBox1.Text, InStrRev(TextBox1.Text, "\"))
 
@@ -170,7 +170,7 @@ Public Class Form1
 
             ' Number 7 gives "007 Tintentod.mp3". Past 999, only the last three digits are kept.
             newname = Microsoft.VisualBasic.Right("000" + CStr(i + 1), 3) + " Tintentod.mp3"
-            Rename(CStr(sourcepath & filename), CStr(sourcepath & newname))
+            Rename(sourcepath & filename, sourcepath & newname)
         Next
         Button2.BackColor = Color.LightPink
 
