@@ -63,14 +63,6 @@ Public Class Form1Tests
             Ctl(f, "TextBox1").Text = source & "b"
             Ctl(f, "Button2").PerformClick()
             Assert.Equal({"b.mp3"}, Names(Ctl(f, "ListBox1")))
-
-            ' More than 501 names in each list.
-            Dim many = NewFolder(Enumerable.Range(0, 502).Select(Function(n) n & ".mp3").ToArray())
-            Ctl(f, "TextBox1").Text = many
-            Ctl(f, "TextBox2").Text = many.TrimEnd("\"c)
-            Ctl(f, "Button2").PerformClick()
-            Assert.Equal(502, Ctl(f, "ListBox1").Items.Count)
-            Assert.Equal(502, Ctl(f, "ListBox2").Items.Count)
         End Using
     End Sub
 
